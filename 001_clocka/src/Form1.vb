@@ -77,7 +77,8 @@ Partial Public Class Form1
     Public y As Integer
     '座標用変数
     '再起動・スタンバイ保存用変数
-    Public douwn1 As Integer
+    ' No hour is -1, so with no [douwn] read yet the power schedule never runs.
+    Public douwn1 As Integer = -1
     Public douwn2 As Integer
     Public douwn3 As Integer
     Public ssflg As Integer
@@ -264,7 +265,7 @@ Partial Public Class Form1
     Public Sub passwdchk()
         Try
             passwdinf = 0
-            If Not (filefcp.TBLRD(pathname, "[INIT]", intval)) Then
+            If Not CBool(filefcp.TBLRD(pathname, "[INIT]", intval)) Then
                 passwdinf = -1
                 Exit Sub
             End If
