@@ -907,4 +907,426 @@ Partial Public Class Form1
 
     End Sub
 
+    '
+    '画面の初期設定
+    '
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Dim i As Integer
+
+        ' The handlers read their choice back by SelectedIndex, so each list keeps their order.
+        ComboBox2.Items.AddRange(New Object() {"4", "8", "12", "16", "20", "22", "24", "38"})
+        ComboBox6.Items.AddRange(New Object() {"赤", "青", "黒", "白", "緑"})
+        ComboBox7.Items.AddRange(New Object() {"赤", "青", "黒", "白", "緑", "透明"})
+        For i = 0 To 23
+            ComboBox3.Items.Add(CStr(i))
+            ComboBox8.Items.Add(CStr(i))
+            ComboBox11.Items.Add(CStr(i))
+            ComboBox14.Items.Add(CStr(i))
+            ComboBox18.Items.Add(CStr(i))
+        Next
+        ' Index 24 is stored as hour 24, which clocka reads as every hour.
+        ComboBox3.Items.Add("毎時")
+        ComboBox8.Items.Add("毎時")
+        ComboBox11.Items.Add("毎時")
+        ComboBox14.Items.Add("毎時")
+        For i = 0 To 5
+            ComboBox4.Items.Add(CStr(i))
+            ComboBox9.Items.Add(CStr(i))
+            ComboBox12.Items.Add(CStr(i))
+            ComboBox15.Items.Add(CStr(i))
+            ComboBox19.Items.Add(CStr(i))
+        Next
+        For i = 0 To 9
+            ComboBox5.Items.Add(CStr(i))
+            ComboBox10.Items.Add(CStr(i))
+            ComboBox13.Items.Add(CStr(i))
+            ComboBox16.Items.Add(CStr(i))
+            ComboBox20.Items.Add(CStr(i))
+        Next
+        For i = 3 To 60
+            ComboBox1.Items.Add(CStr(i))
+        Next
+        For i = 1 To 10
+            ComboBox17.Items.Add(CStr(i))
+        Next
+        ' Index 0 stores "0", every day; index 1 a date from the calendar.
+        DomainUpDown1.Items.AddRange(New Object() {"毎日", "日付指定"})
+        DomainUpDown2.Items.AddRange(New Object() {"毎日", "日付指定"})
+        DomainUpDown3.Items.AddRange(New Object() {"毎日", "日付指定"})
+        DomainUpDown4.Items.AddRange(New Object() {"毎日", "日付指定"})
+
+        'テーブルデータの初期設定
+        tblinit()
+
+    End Sub
+
+    '
+    'テーブルデータの読み込み
+    '
+    Sub tblinit()
+
+        ' Each key is read into its field and shown in its control, whose handler may set the
+        ' field again in its own form; the save* twin then takes the field, so endsub writes only
+        ' what is changed after this.
+        Try
+            filefcp.TBLRD(pathname, "[font]", fontsize)
+            ComboBox2.SelectedIndex = ComboBox2.Items.IndexOf(fontsize)
+            savefontsize = fontsize
+            filefcp.TBLRD(pathname, "[wide]", wide)
+            If wide = "off" Then
+                RadioButton2.Checked = True
+            Else
+                RadioButton1.Checked = True
+            End If
+            savewide = wide
+            filefcp.TBLRD(pathname, "[texth]", texth)
+            filefcp.TBLRD(pathname, "[textw]", textw)
+            filefcp.TBLRD(pathname, "[formh]", formh)
+            filefcp.TBLRD(pathname, "[formw]", formw)
+
+            filefcp.TBLRD(pathname, "[date1]", strdate1)
+            DomainUpDown1.SelectedIndex = IIf(strdate1 = "0", 0, 1)
+            savestrdate1 = strdate1
+            filefcp.TBLRD(pathname, "[date2]", strdate2)
+            DomainUpDown2.SelectedIndex = IIf(strdate2 = "0", 0, 1)
+            savestrdate2 = strdate2
+            filefcp.TBLRD(pathname, "[date3]", strdate3)
+            DomainUpDown3.SelectedIndex = IIf(strdate3 = "0", 0, 1)
+            savestrdate3 = strdate3
+            filefcp.TBLRD(pathname, "[date4]", strdate4)
+            DomainUpDown4.SelectedIndex = IIf(strdate4 = "0", 0, 1)
+            savestrdate4 = strdate4
+
+            filefcp.TBLRD(pathname, "[15]", wav15file)
+            TextBox3.Text = wav15file
+            savetextbox3text = wav15file
+            filefcp.TBLRD(pathname, "[30]", wav30file)
+            TextBox2.Text = wav30file
+            savetextbox2text = wav30file
+            filefcp.TBLRD(pathname, "[45]", wav45file)
+            TextBox5.Text = wav45file
+            savetextbox5text = wav45file
+            filefcp.TBLRD(pathname, "[60]", wav60file)
+            TextBox1.Text = wav60file
+            savetextbox1text = wav60file
+            filefcp.TBLRD(pathname, "[ff]", wavsitei01file)
+            TextBox4.Text = wavsitei01file
+            savetextbox4text = wavsitei01file
+            filefcp.TBLRD(pathname, "[f2]", wavsitei02file)
+            TextBox7.Text = wavsitei02file
+            savetextbox7text = wavsitei02file
+            filefcp.TBLRD(pathname, "[f3]", wavsitei03file)
+            TextBox8.Text = wavsitei03file
+            savetextbox8text = wavsitei03file
+            filefcp.TBLRD(pathname, "[f4]", wavsitei04file)
+            TextBox6.Text = wavsitei04file
+            savetextbox6text = wavsitei04file
+
+            filefcp.TBLRD(pathname, "[hh]", hh)
+            ComboBox3.SelectedIndex = CInt(hh)
+            savehh = hh
+            filefcp.TBLRD(pathname, "[h2]", h2)
+            ComboBox11.SelectedIndex = CInt(h2)
+            saveh2 = h2
+            filefcp.TBLRD(pathname, "[h3]", h3)
+            ComboBox14.SelectedIndex = CInt(h3)
+            saveh3 = h3
+            filefcp.TBLRD(pathname, "[h4]", h4)
+            ComboBox8.SelectedIndex = CInt(h4)
+            saveh4 = h4
+
+            ' Minutes are kept as two digits, the tens and the ones in a box each.
+            filefcp.TBLRD(pathname, "[mm]", savemm)
+            ComboBox4.SelectedIndex = CInt(Mid(savemm, 1, 1))
+            ComboBox5.SelectedIndex = CInt(Mid(savemm, 2, 1))
+            filefcp.TBLRD(pathname, "[m2]", savem2)
+            ComboBox12.SelectedIndex = CInt(Mid(savem2, 1, 1))
+            ComboBox13.SelectedIndex = CInt(Mid(savem2, 2, 1))
+            filefcp.TBLRD(pathname, "[m3]", savem3)
+            ComboBox15.SelectedIndex = CInt(Mid(savem3, 1, 1))
+            ComboBox16.SelectedIndex = CInt(Mid(savem3, 2, 1))
+            filefcp.TBLRD(pathname, "[m4]", savem4)
+            ComboBox9.SelectedIndex = CInt(Mid(savem4, 1, 1))
+            ComboBox10.SelectedIndex = CInt(Mid(savem4, 2, 1))
+
+            filefcp.TBLRD(pathname, "[color]", color)
+            ComboBox6.SelectedIndex = ComboBox6.Items.IndexOf(color)
+            savecolor = color
+            filefcp.TBLRD(pathname, "[bcolor]", bcolor)
+            ComboBox7.SelectedIndex = ComboBox7.Items.IndexOf(bcolor)
+            savebcolor = bcolor
+
+            filefcp.TBLRD(pathname, "[toumei]", toumei)
+            Select Case toumei
+                Case "0.1"
+                    RadioButton5.Checked = True
+                Case "0.3"
+                    RadioButton6.Checked = True
+                Case "0.7"
+                    RadioButton7.Checked = True
+                Case "1.0"
+                    RadioButton8.Checked = True
+            End Select
+            savetoumei = toumei
+
+            filefcp.TBLRD(pathname, "[taskbar]", taskbar)
+            If taskbar = "on" Then
+                RadioButton3.Checked = True
+            Else
+                RadioButton4.Checked = True
+            End If
+            savetaskbar = taskbar
+
+            ' The box beside each message sets the flag at the same position as its handler.
+            filefcp.TBLRD(pathname, "[wavgaid]", wavgaid)
+            CheckBox1.Checked = (Mid(wavgaid, 1, 1) = "1")
+            CheckBox3.Checked = (Mid(wavgaid, 2, 1) = "1")
+            CheckBox5.Checked = (Mid(wavgaid, 3, 1) = "1")
+            CheckBox7.Checked = (Mid(wavgaid, 4, 1) = "1")
+            CheckBox2.Checked = (Mid(wavgaid, 6, 1) = "1")
+            CheckBox4.Checked = (Mid(wavgaid, 7, 1) = "1")
+            CheckBox6.Checked = (Mid(wavgaid, 8, 1) = "1")
+            CheckBox8.Checked = (Mid(wavgaid, 9, 1) = "1")
+            CheckBox9.Checked = (Mid(wavgaid, 11, 1) = "1")
+            CheckBox11.Checked = (Mid(wavgaid, 12, 1) = "1")
+            CheckBox13.Checked = (Mid(wavgaid, 13, 1) = "1")
+            CheckBox15.Checked = (Mid(wavgaid, 14, 1) = "1")
+            CheckBox10.Checked = (Mid(wavgaid, 16, 1) = "1")
+            CheckBox12.Checked = (Mid(wavgaid, 17, 1) = "1")
+            CheckBox14.Checked = (Mid(wavgaid, 18, 1) = "1")
+            CheckBox16.Checked = (Mid(wavgaid, 19, 1) = "1")
+            savewavgaid = wavgaid
+
+            filefcp.TBLRD(pathname, "[gd15]", gd15)
+            RichTextBox1.Text = gd15
+            savegd15 = gd15
+            filefcp.TBLRD(pathname, "[gd30]", gd30)
+            RichTextBox6.Text = gd30
+            savegd30 = gd30
+            filefcp.TBLRD(pathname, "[gd45]", gd45)
+            RichTextBox7.Text = gd45
+            savegd45 = gd45
+            filefcp.TBLRD(pathname, "[gd60]", gd60)
+            RichTextBox8.Text = gd60
+            savegd60 = gd60
+            filefcp.TBLRD(pathname, "[gds1]", gds1)
+            RichTextBox2.Text = gds1
+            savegds1 = gds1
+            filefcp.TBLRD(pathname, "[gds2]", gds2)
+            RichTextBox3.Text = gds2
+            savegds2 = gds2
+            filefcp.TBLRD(pathname, "[gds3]", gds3)
+            RichTextBox4.Text = gds3
+            savegds3 = gds3
+            filefcp.TBLRD(pathname, "[gds4]", gds4)
+            RichTextBox5.Text = gds4
+            savegds4 = gds4
+            ' The boxes turn grey on an edit, and the designer's text counts as one.
+            For Each box As System.Windows.Forms.RichTextBox In New System.Windows.Forms.RichTextBox() _
+                    {RichTextBox1, RichTextBox2, RichTextBox3, RichTextBox4, RichTextBox5, RichTextBox6, RichTextBox7, RichTextBox8}
+                box.BackColor = System.Drawing.SystemColors.Window
+            Next
+
+            filefcp.TBLRD(pathname, "[temae]", temae)
+            CheckBox17.Checked = (temae = "1")
+            savetemae = temae
+            filefcp.TBLRD(pathname, "[pipeet]", pipeet)
+            ComboBox1.SelectedIndex = CInt(pipeet) - 3
+            savepipeet = pipeet
+            filefcp.TBLRD(pathname, "[wavcnt]", wavcnt)
+            ComboBox17.SelectedIndex = CInt(wavcnt) - 1
+            savewavcnt = wavcnt
+            filefcp.TBLRD(pathname, "[loot]", loot)
+            If loot = "2" Then
+                RadioButton10.Checked = True
+            Else
+                RadioButton9.Checked = True
+            End If
+            saveloot = loot
+
+            ' [douwn] is HHMM; the minute boxes go first, so the hour's label shows them.
+            filefcp.TBLRD(pathname, "[douwn]", douwn)
+            filefcp.TBLRD(pathname, "[douwnflg]", douwnflg)
+            savedouwn = douwn
+            savedouwnflg = douwnflg
+            douwn1 = Mid(douwn, 1, 2)
+            douwn2 = Mid(douwn, 3, 1)
+            douwn3 = Mid(douwn, 4, 1)
+            If douwn <> "" Then
+                ComboBox19.SelectedIndex = CInt(douwn2)
+                ComboBox20.SelectedIndex = CInt(douwn3)
+                ComboBox18.SelectedIndex = CInt(douwn1)
+            End If
+            Select Case douwnflg
+                Case "1"
+                    CheckBox18.Checked = True
+                Case "2"
+                    CheckBox19.Checked = True
+                Case "3"
+                    CheckBox20.Checked = True
+            End Select
+            If douwn = "" Then
+                Button20_Click(Button20, EventArgs.Empty)
+            End If
+
+            filefcp.TBLRD(pathname, "[timeadd]", timeadd)
+            NumericUpDown1.Value = CDec(timeadd)
+            savetimeadd = timeadd
+
+        Catch ex As Exception
+            MsgBox("clockb [tblrd err]", +MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+
+    '
+    'wavファイルの選択
+    '
+    Sub wavfilesel(ByRef data As String, ByVal box As System.Windows.Forms.TextBox)
+
+        ' RestoreDirectory keeps the current directory, where .\clock.ini is read and written.
+        OpenFileDialog1.RestoreDirectory = True
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            data = OpenFileDialog1.FileName
+            box.Text = data
+        End If
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        wavfilesel(wav15file, TextBox3)
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        wavfilesel(wav30file, TextBox2)
+
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+
+        wavfilesel(wav45file, TextBox5)
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        wavfilesel(wav60file, TextBox1)
+
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+
+        wavfilesel(wavsitei01file, TextBox4)
+
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+
+        wavfilesel(wavsitei02file, TextBox7)
+
+    End Sub
+
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+
+        wavfilesel(wavsitei03file, TextBox8)
+
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+
+        wavfilesel(wavsitei04file, TextBox6)
+
+    End Sub
+
+    'コンボックスの選択が変わったとき
+    Private Sub DomainUpDown1_SelectedItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DomainUpDown1.SelectedItemChanged
+
+        no = DomainUpDown1.SelectedIndex
+
+        If no = -1 Then
+            Exit Sub
+        End If
+
+        ' Same rule as for DomainUpDown3, applied to strdate1.
+        If no = 1 Then
+            'カレンダーから日付を選択した場合
+            DateTimePicker1.Visible = True
+
+            If strdate1 <> "0" Then
+                DateTimePicker1.Value = CDate(strdate1)
+            Else
+                strdate1 = CStr(DateTimePicker1.Value)
+            End If
+        Else
+            DateTimePicker1.Visible = False
+            strdate1 = "0"
+        End If
+
+    End Sub
+
+    'カレンダーから日付選択した時の処理（カレンダーを使うため）
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
+
+        strdate1 = CStr(DateTimePicker1.Value)
+
+    End Sub
+
+    'コンボックスの選択が変わったとき
+    Private Sub DomainUpDown2_SelectedItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DomainUpDown2.SelectedItemChanged
+
+        no = DomainUpDown2.SelectedIndex
+
+        If no = -1 Then
+            Exit Sub
+        End If
+
+        ' Same rule as for DomainUpDown3, applied to strdate2.
+        If no = 1 Then
+            'カレンダーから日付を選択した場合
+            DateTimePicker2.Visible = True
+
+            If strdate2 <> "0" Then
+                DateTimePicker2.Value = CDate(strdate2)
+            Else
+                strdate2 = CStr(DateTimePicker2.Value)
+            End If
+        Else
+            DateTimePicker2.Visible = False
+            strdate2 = "0"
+        End If
+
+    End Sub
+
+    'カレンダーから日付選択した時の処理（カレンダーを使うため）
+    Private Sub DateTimePicker2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.ValueChanged
+
+        strdate2 = CStr(DateTimePicker2.Value)
+
+    End Sub
+
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+
+        wide = "on"
+
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+
+        ' clocka shows hours and minutes only for "off".
+        wide = "off"
+
+    End Sub
+
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+
+        'バージョン表示
+        Dim frm As New clockb2
+        frm.ShowDialog()
+
+    End Sub
+
 End Class
