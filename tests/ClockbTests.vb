@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Xunit
-
 Public Class ClockbTests
 
     Function Options() As clockb.Form1

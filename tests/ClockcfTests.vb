@@ -1,5 +1,3 @@
-Imports Xunit
-
 Public Class ClockcfTests
 
     Sub Message(ByVal flags As String)

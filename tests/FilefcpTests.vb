@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Xunit
-
 ''' <summary>
 ''' The settings table's rules, in each copy of filefcp: clockb's, clockc's (built into clocka
 ''' too) and clockf's.

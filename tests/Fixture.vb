@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Text
-Imports Xunit
-
 ' The tests share the process's current directory, where the programs read .\clock.ini.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
