@@ -19,9 +19,7 @@ Public Class ClockaTests
         Close(f)
     End Sub
 
-    Function Table() As String
-        Return "C:/WINDOWS/system32/sgnl.tbl"
-    End Function
+    Const Table As String = "C:/WINDOWS/system32/sgnl.tbl"
 
     <Fact>
     Sub FirstStartShowsTheTimeAsClockIniSays()
@@ -37,7 +35,7 @@ Public Class ClockaTests
             Assert.NotEqual(first, f.TextBox1.Text)
             Assert.InRange(Math.Abs(DateDiff(DateInterval.Second, CDate(f.TextBox1.Text), CDate(Mid(Now(), 12, 8)))), 0, 1)
             ' The first start records the trial's start and turns [INIT] on, so the rest applies.
-            Assert.Equal(CStr(Today()), Ini("[date]", Table()))
+            Assert.Equal(CStr(Today()), Ini("[date]", Table))
             Assert.Equal("on", Ini("[INIT]"))
             Assert.Equal(Screen.PrimaryScreen.Bounds.Width - f.TextBox1.Width, f.Location.X)
             Assert.Equal(30, f.Location.Y)
@@ -181,7 +179,7 @@ Public Class ClockaTests
         Done(f)
         Assert.Equal(0, f.passwdinf)
         Assert.Equal("on", Ini("[INIT]"))
-        Assert.Equal(CStr(Today()), Ini("[date]", Table()))
+        Assert.Equal(CStr(Today()), Ini("[date]", Table))
     End Sub
 
     ''' <summary>
@@ -197,7 +195,7 @@ Public Class ClockaTests
         NewFolder()
         Recorder("clocke.exe")
         SetIni("clock.ini", "[INIT]", init)
-        SetIni(Table(), "[date]", CStr(Today().AddDays(-daysago)))
+        SetIni(Table, "[date]", CStr(Today().AddDays(-daysago)))
         Dim f As New clocka.Form1()
         f.passwdchk()
         Done(f)

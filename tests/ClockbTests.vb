@@ -109,14 +109,19 @@ Public Class ClockbTests
     End Sub
 
     ''' <summary>
-    ''' Where a control's middle stands in the options window, as this form lays it out.
+    ''' Where the named controls' middles stand in the options window, as one such form lays
+    ''' them out.
     ''' </summary>
-    Function Spot(ByVal name As String) As String
+    Function Spots(ByVal ParamArray names() As String) As String()
         Dim f As clockb.Form1 = Options()
-        Dim c As Control = f.Controls.Find(name, True)(0)
-        Dim at As Point = f.PointToClient(c.Parent.PointToScreen(New Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2)))
+        Dim at(names.Length - 1) As String
+        For i As Integer = 0 To names.Length - 1
+            Dim c As Control = f.Controls.Find(names(i), True)(0)
+            Dim p As Point = f.PointToClient(c.Parent.PointToScreen(New Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2)))
+            at(i) = p.X & " " & p.Y
+        Next
         Close(f)
-        Return at.X & " " & at.Y
+        Return at
     End Function
 
     Function Click(ByVal window As String, ByVal spot As String) As String
@@ -127,12 +132,11 @@ Public Class ClockbTests
     Sub CancelQuitsAndLeavesClockIniAsItWas()
         NewFolder()
         Dim before() As Byte = File.ReadAllBytes("clock.ini")
-        Dim flag As String = Spot("CheckBox1")
-        Dim cancel As String = Spot("Button12")
+        Dim at() As String = Spots("CheckBox1", "Button12")
         Dim p As Process = Nothing
         Dim w As String = RunWindow("clockb.exe", "^clocka ", p)
-        Click(w, flag)
-        Click(w, cancel)
+        Click(w, at(0))
+        Click(w, at(1))
         Assert.True(Quits(p))
         Assert.Equal(before, File.ReadAllBytes("clock.ini"))
     End Sub
@@ -145,21 +149,19 @@ Public Class ClockbTests
         NewFolder()
         File.WriteAllText("chime.wav", "")
         Dim wave As String = Path.GetFullPath("chime.wav")
-        Dim pick As String = Spot("Button3")
-        Dim play As String = Spot("Button6")
-        Dim ok As String = Spot("Button11")
+        Dim at() As String = Spots("Button3", "Button6", "Button11")
         Dim p As Process = Nothing
         Dim w As String = RunWindow("clockb.exe", "^clocka ", p)
         Dim dialogs() As String = Shown("^Open$")
-        Click(w, pick)
+        Click(w, at(0))
         Dim dialog As String = NewWindow("^Open$", dialogs)
         Assert.NotEqual("", dialog)
         Xdo("mousemove --window " & dialog & " 200 200")
         Xdo("type --delay 20 " & wave)
         Xdo("key Return")
         Threading.Thread.Sleep(1000)
-        Click(w, play)
-        Click(w, ok)
+        Click(w, at(1))
+        Click(w, at(2))
         Assert.True(Quits(p))
         Assert.Equal(wave & vbLf, File.ReadAllText("sound.log"))
         Assert.Equal(wave, Ini("[15]"))
@@ -171,7 +173,7 @@ Public Class ClockbTests
     <Fact>
     Sub VersionShowsTheAboutWindowAndOkClosesIt()
         NewFolder()
-        Dim blank As String = Spot("GroupBox8").Split(" "c)(1)
+        Dim blank As String = Spots("GroupBox8")(0).Split(" "c)(1)
         Dim p As Process = Nothing
         Dim w As String = RunWindow("clockb.exe", "^clocka ", p)
         Dim windows() As String = Shown("^clocka ")

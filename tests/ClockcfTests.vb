@@ -26,8 +26,8 @@ Public Class ClockcfTests
     <Fact>
     Sub WithoutItsFlagClockcAndClockfQuitAtOnce()
         Message("0000000000000000000")
-        Assert.True(Run("clockc.exe").WaitForExit(10000))
-        Assert.True(Run("clockf.exe").WaitForExit(10000))
+        Assert.True(Quits(Run("clockc.exe")))
+        Assert.True(Quits(Run("clockf.exe")))
         Assert.Equal("", Started())
     End Sub
 
