@@ -26,6 +26,8 @@ Public Class ClockaTests
         NewFolder()
         SetIni("clock.ini", "[xpoint]", "5000", "[ypoint]", "30", "[font]", "16", "[color]", "赤",
                "[bcolor]", "黒", "[toumei]", "0.7", "[temae]", "0", "[taskbar]", "on")
+        ' The clock's tick must change its controls from the window's own thread.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim f As New clocka.Form1()
         f.Show()
         Try
@@ -47,6 +49,7 @@ Public Class ClockaTests
             Assert.False(f.TopMost)
             Assert.True(f.ShowInTaskbar)
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             Done(f)
         End Try
     End Sub
@@ -162,9 +165,15 @@ Public Class ClockaTests
         Assert.Equal(command & vbLf, Started())
     End Sub
 
-    <Fact>
-    Sub ShippedClockIniHasNoPowerSchedule()
+    ''' <summary>
+    ''' The shipped clock.ini has an empty [douwn]; an older one may have none.
+    ''' </summary>
+    <Theory>
+    <InlineData("")>
+    <InlineData(Nothing)>
+    Sub WithoutAPowerTimeNoPowerScheduleRuns(ByVal douwn As String)
         NewFolder()
+        SetIni("clock.ini", "[douwn]", douwn)
         Dim f As New clocka.Form1()
         f.tblrdonry()
         Done(f)

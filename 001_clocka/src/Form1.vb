@@ -142,6 +142,9 @@ Partial Public Class Form1
         fontini()
         '色
         AddHandler aTimer.Elapsed, AddressOf OnTimedEvent
+        ' Each tick runs on the form's thread, which owns the controls it changes, and ticks
+        ' never overlap.
+        aTimer.SynchronizingObject = Me
         aTimer.AutoReset = True
         aTimer.Enabled = True
         widesub()
@@ -426,7 +429,8 @@ Partial Public Class Form1
                 Me.TransparencyKey = Color.Purple
                 TextBox1.BackColor = Color.Purple
                 Me.BackColor = Color.Purple
-            Else
+            ElseIf Opacity = 1 Then
+                ' Turning AllowTransparency off would also reset a [toumei] below 1.
                 Me.AllowTransparency = False
             End If
         Catch
@@ -485,9 +489,10 @@ Partial Public Class Form1
 
             '報時来込み 
             '再起動・スタンバイ
+            tbx = ""
             filefcp.TBLRD(pathname, "[douwn]", tbx)
-            ' [douwn] is read as HHMM, so "2330" gives hour 23 and minute 30. An empty value keeps
-            ' the earlier setting.
+            ' [douwn] is read as HHMM, so "2330" gives hour 23 and minute 30. An empty or missing
+            ' value keeps the earlier setting.
             If tbx <> "" Then
                 douwn1 = CInt(Mid(tbx, 1, 2))
                 douwn2 = CInt(Mid(tbx, 3, 2))
@@ -542,6 +547,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub playsub()
         TextBox1.Text = CType(Minute(Now()), String) + "分"
+        ' The tick runs on the form's thread, so the text is drawn now, before that thread sleeps.
+        Application.DoEvents()
         System.Threading.Thread.Sleep(1000)
         '報時 
         zflg = 0
