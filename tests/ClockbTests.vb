@@ -46,6 +46,10 @@ Public Class ClockbTests
             ' Nothing is changed yet, so saving writes nothing.
             f.endsub()
             Assert.Equal(before, File.ReadAllBytes("clock.ini"))
+            ' Checking another action leaves it alone checked, and it is the one saved.
+            f.CheckBox20.Checked = True
+            Assert.Equal(New Boolean() {False, False, True}, New Boolean() {f.CheckBox18.Checked, f.CheckBox19.Checked, f.CheckBox20.Checked})
+            Assert.Equal("3", f.douwnflg)
         Finally
             Close(f)
         End Try

@@ -646,7 +646,7 @@ Partial Public Class Form1
             End If
 
             'ヘルプ処理中なら終了させる
-            myProcesses = Diagnostics.Process.GetProcessesByName("winhlp32")
+            myProcesses = Diagnostics.Process.GetProcessesByName("hh")
 
             ' This runs on every save, whether or not anything changed.
             For Each myProcess In myProcesses

@@ -175,6 +175,8 @@ Partial Public Class Form1
     ''' restart. Each box clears the other two so only one stays checked.
     ''' </summary>
     Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.CheckedChanged
+        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
+        If Not CheckBox18.Checked Then Exit Sub
         wkn = "休止"
         douwnflg = "1"
         CheckBox19.Checked = False
@@ -182,6 +184,8 @@ Partial Public Class Form1
         Label17.Text = ComboBox18.Text & "時" & Mid(douwn2, 1, 2) & Mid(douwn3, 1, 1) & "分" & wkn & "実行予定"
     End Sub
     Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox19.CheckedChanged
+        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
+        If Not CheckBox19.Checked Then Exit Sub
         wkn = "電電断"
         douwnflg = "2"
         CheckBox18.Checked = False
@@ -189,6 +193,8 @@ Partial Public Class Form1
         Label17.Text = ComboBox18.Text & "時" & Mid(douwn2, 1, 2) & Mid(douwn3, 1, 1) & "分" & wkn & "実行予定"
     End Sub
     Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox20.CheckedChanged
+        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
+        If Not CheckBox20.Checked Then Exit Sub
         wkn = "再起動"
         douwnflg = "3"
         CheckBox18.Checked = False
