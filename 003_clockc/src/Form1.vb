@@ -45,9 +45,9 @@ Public Class Form1
         ' and DoubleClick handlers move to the new icon.
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon()
         Me.NotifyIcon.Icon = Me.Icon
-        ' NotifyIcon.Text throws when given more than 63 characters, so the message and header
-        ' must fit within that.
-        Me.NotifyIcon.Text = msg
+        ' NotifyIcon.Text throws when given more than 63 characters, so a longer message is cut
+        ' there.
+        Me.NotifyIcon.Text = Mid(msg, 1, 63)
         Me.NotifyIcon.Visible = True
         mMenuItems(0) = New MenuItem("終了", New EventHandler(AddressOf ExitSelect))
         Dim mcontext As New ContextMenu(mMenuItems)

@@ -61,7 +61,7 @@ Public Class Form1
             filefcp.TBLRD(pathname, "[wavgaid]", wavgaid)
             filefcp.TBLRD(pathname, "[pipeet]", textdata)
             ' A missing, empty or non-numeric [pipeet] value makes CInt throw, so the Catch below
-            ' ends Load with no timer started and the form never moves.
+            ' ends the program.
             pipeet = CInt(textdata)
             ' Must be cleared because the cases below only set textdata when their flag is "1";
             ' otherwise the pipeet number would be shown as the message.
@@ -145,6 +145,8 @@ Public Class Form1
             '----------------------------------------------------------------------------
             xxmax = Len(textdata) * 17
             Dim t As New Timers.Timer(timeint)
+            ' The form is moved on its own thread.
+            t.SynchronizingObject = Me
 
             '---------------------------------------------------------------------------
             '   イベントに関数ポンタをセットしてスタート
@@ -154,7 +156,7 @@ Public Class Form1
             t.Enabled = True
 
         Catch
-
+            End
         End Try
 
     End Sub
