@@ -172,10 +172,10 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' The three boxes choose the action: douwnflg "1" is hibernate, "2" is shutdown and "3" is
-    ''' restart. Each box clears the other two so only one stays checked.
+    ''' restart. Each box clears the other two so only one stays checked. A box acts only when it
+    ''' becomes checked: unchecking one, which the other two do too, leaves the chosen action as it is.
     ''' </summary>
     Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.CheckedChanged
-        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
         If Not CheckBox18.Checked Then Exit Sub
         wkn = "休止"
         douwnflg = "1"
@@ -184,7 +184,6 @@ Partial Public Class Form1
         Label17.Text = ComboBox18.Text & "時" & Mid(douwn2, 1, 2) & Mid(douwn3, 1, 1) & "分" & wkn & "実行予定"
     End Sub
     Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox19.CheckedChanged
-        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
         If Not CheckBox19.Checked Then Exit Sub
         wkn = "電電断"
         douwnflg = "2"
@@ -193,7 +192,6 @@ Partial Public Class Form1
         Label17.Text = ComboBox18.Text & "時" & Mid(douwn2, 1, 2) & Mid(douwn3, 1, 1) & "分" & wkn & "実行予定"
     End Sub
     Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox20.CheckedChanged
-        ' Unchecking a box, which the other two boxes do too, leaves the chosen action as it is.
         If Not CheckBox20.Checked Then Exit Sub
         wkn = "再起動"
         douwnflg = "3"
