@@ -24,7 +24,7 @@ test)
         "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -noshadow
     ;;
 clocka | clockb | clockc | clockf | clocke)
-    if [ ! -f bin/libwinmm.so ] || [ -n "$(find 00* stubs -newer bin/libwinmm.so -type f)" ]; then
+    if [ ! -f bin/libwinmm.so ] || [ -n "$(find clock? stubs -newer bin/libwinmm.so -type f)" ]; then
         build
     fi
     # One folder, as the programs start each other as .\clockb.exe and share .\clock.ini.
@@ -35,7 +35,7 @@ clocka | clockb | clockc | clockf | clocke)
     ln -sfn C: run/c:
     # The programs rewrite these, so an existing one is kept. The trial table starts empty, as an
     # installer leaves it; clocka's first start records the date in it.
-    [ -f run/clock.ini ] || cp 001_clocka/src/clock.ini run/
+    [ -f run/clock.ini ] || cp clocka/clock.ini run/
     [ -f run/C:/WINDOWS/system32/sgnl.tbl ] || : > run/C:/WINDOWS/system32/sgnl.tbl
     cd run
     LANG=ja_JP.UTF-8 MONO_IOMAP=all exec mono "./$1.exe"
