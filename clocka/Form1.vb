@@ -48,7 +48,7 @@ Partial Public Class Form1
     Public wavgaid As String
     Public gaideno As String
     '処理保存
-    Public intfont As VariantType
+    Public intfont As Integer
     Public timeint As Integer = 1000
     Public lng As Integer = 8
     '座標
@@ -83,7 +83,7 @@ Partial Public Class Form1
     Public douwn3 As Integer
     Public ssflg As Integer
     '再起動・スタンバイ保存用変数
-    Public aTimer As New System.Timers.Timer(CType(timeint, Double))
+    Public aTimer As New System.Timers.Timer(timeint)
     Public secondsaveint As Integer = -1
 
     Public Sub New()
@@ -93,9 +93,7 @@ Partial Public Class Form1
 
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseMove
         ' Dragging needs the left button alone.
-        If Not System.Windows.Forms.MouseButtons.Left <> e.Button Then
-            Dim srcRect As Rectangle
-            srcRect = System.Windows.Forms.Screen.PrimaryScreen.Bounds
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' The form moves by how far the pointer has moved since MouseDown, so the grab point
             ' stays under the pointer.
             Me.Left = Me.Left + e.X - Form_X
@@ -342,14 +340,14 @@ Partial Public Class Form1
                     y = CInt(tbx)
 
                     Dim s As System.Drawing.Size = System.Windows.Forms.SystemInformation.PrimaryMonitorSize()
-                    ymax = CType(s.Height(), Integer)
-                    xmax = CType(s.Width(), Integer)
+                    ymax = s.Height
+                    xmax = s.Width
                     ' Only the right and bottom edges are clamped. With a 1920-wide screen and a
                     ' 60-wide box, x is at most 1860.
-                    If x > (xmax - CInt(TextBox1.Width)) Then
+                    If x > (xmax - TextBox1.Width) Then
                         x = (xmax - TextBox1.Width)
                     End If
-                    If y > (ymax - CInt(TextBox1.Height)) Then
+                    If y > (ymax - TextBox1.Height) Then
                         y = (ymax - TextBox1.Height)
                     End If
                     Me.SetDesktopLocation(x, y)
@@ -383,7 +381,7 @@ Partial Public Class Form1
             filefcp.TBLRD(pathname, "[formw]", tbx)
             Me.Width = CInt(tbx)
             filefcp.TBLRD(pathname, "[bcolor]", tbx)
-            TextBox1.Font = New Font("Arial", CInt(intfont))
+            TextBox1.Font = New Font("Arial", intfont)
             ' The bold font is built from the Arial font above, so the size set there carries
             ' over.
             TextBox1.Font = New Font(TextBox1.Font, System.Drawing.FontStyle.Bold)
