@@ -10,7 +10,7 @@ Module filefcp
     ''' </summary>
     Function TBLRD(ByVal pathname As String, ByVal tblname As String, ByRef outarea As String) As String
 
-        Dim Buffer, wkstring As String
+        Dim Buffer As String
         Dim n As Integer
         n = -1
         Try
@@ -24,15 +24,13 @@ Module filefcp
             Loop
             FileClose(1)
         Catch
-            wkstring = False
-            Return wkstring
+            Return False
         End Try
         If n = 0 Then
-            wkstring = True
+            Return True
         Else
-            wkstring = False
+            Return False
         End If
-        Return wkstring
 
     End Function
 
@@ -62,10 +60,7 @@ Module filefcp
 
         Dim Buffer, wkstring As String
         Dim i As Integer
-        Dim result As String
         Dim work As String = ".\tmp.txt"
-
-        wkstring = ""
 
         wkstring = tblname & " " & writearea & vbNewLine
 
@@ -104,8 +99,7 @@ Module filefcp
         Catch
             Return False
         End Try
-        result = True
-        Return result
+        Return True
 
     End Function
     Public Function fileerror(ByVal inname As String, ByVal locno As Integer)

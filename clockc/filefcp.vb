@@ -72,10 +72,9 @@ Module filefcp
     '*****************************************
     Public Function TBLWT(ByVal pathname As String, ByVal tblname As String, ByVal writearea As String) As String
         Dim tmppath As String = ".\tmp.txt"
-        Dim olderr As Integer
+        Dim matchcnt As Integer
         Dim Buffer As String
         Dim writebuffer As String = ""
-        Dim ret As Integer
 
         ' With the key "[gd15]" and the text "Hi", this gives "[gd15] Hi", which TBLRD reads back
         ' as "Hi".
@@ -94,18 +93,17 @@ Module filefcp
             FileOpen(2, pathname, OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
 
         Catch
-            ret = 0
             Return False
         End Try
 
         Try
-            olderr = 0
+            matchcnt = 0
             Do While Not EOF(1)
                 ' LineInput strips the line ending, so it is added back here.
                 Buffer = LineInput(1) & vbCrLf
                 If Mid(Buffer, 1, Len(tblname)) = tblname Then
                     FilePut(2, writebuffer, -1, False)
-                    olderr = olderr + 1
+                    matchcnt = matchcnt + 1
                 ElseIf Mid(Buffer, 1, 1) = vbCrLf Then
                 ElseIf Mid(Buffer, 1, 1) = "[" Then
                     ' Only lines starting with "[" are kept; all other lines are dropped from the
@@ -114,12 +112,11 @@ Module filefcp
                 End If
             Loop
         Catch
-            ret = 1
             Return False
         End Try
 
         Try
-            If olderr = 0 Then
+            If matchcnt = 0 Then
                 ' When no line had the key, the entry is appended at the end.
                 FilePut(2, writebuffer, -1, False)
             End If
@@ -128,7 +125,6 @@ Module filefcp
             FileClose(2)
 
         Catch
-            ret = 2
             Return False
         End Try
 

@@ -247,24 +247,24 @@ Module filefcp
 
 
         Dim i As Integer
-        Dim x As Integer
-        Dim y As String
-        Dim z As String = ""
+        Dim tbllen As Integer
+        Dim str As String
+        Dim buf As String = ""
         ' Reset for every line so m is 0 only for the line that matched.
         m = -1
-        x = Len(tblname)
-        y = Mid(Buffer, 1, x)
-        If y = tblname Then
+        tbllen = Len(tblname)
+        str = Mid(Buffer, 1, tbllen)
+        If str = tblname Then
             m = 0
             For i = 1 To 240
                 ' The value starts two characters after the key, skipping the separator that TBLWT
                 ' writes: "[pipeet] 40" gives "40". At most 240 characters are kept.
-                If Mid(Buffer, x + 1 + i, 1) = "" Then      ' 文字列の終わりまで読み込み(最大240ケタ)する
+                If Mid(Buffer, tbllen + 1 + i, 1) = "" Then      ' 文字列の終わりまで読み込み(最大240ケタ)する
                     Exit For
                 End If
-                z = z + Mid(Buffer, x + 1 + i, 1)        'データ部分を文字として書き込み
+                buf = buf + Mid(Buffer, tbllen + 1 + i, 1)        'データ部分を文字として書き込み
             Next i
-            outarea = z
+            outarea = buf
         End If
         '---------------------------------------------------------------------------
     End Sub
@@ -280,12 +280,10 @@ Module filefcp
         '   変数定義部（テーブル書き込み
         '---------------------------------------------------------------------------
         Dim Buffer As String                         ' テーブル読み込みワーク用
-        Dim z As Integer
-        Dim m As String
+        Dim matchcnt As Integer
+        Dim writebuffer As String
         Dim tmppath As String = ".\tmp.txt"
-        m = ""
-        m = tblname + " " + writearea + vbCrLf   ' 書き込む行を作成
-        Dim errcd As Integer
+        writebuffer = tblname + " " + writearea + vbCrLf   ' 書き込む行を作成
         '---------------------------------------------------------------------------
         '   主処理（テーブル書き込み
         '---------------------------------------------------------------------------
@@ -299,13 +297,12 @@ Module filefcp
             FileOpen(2, pathname, OpenMode.Binary)
 
         Catch
-            errcd = 0
             TBLWT = False
             Exit Function
         End Try
 
         Try
-            z = 0
+            matchcnt = 0
             Do Until EOF(1)             ' 総てのデータを読み込み終わるまでループ
                 Buffer = LineInput(1) + vbCrLf
                 '---------------------------------------------------------------------------
@@ -313,8 +310,8 @@ Module filefcp
                 '---------------------------------------------------------------------------
                 If Mid(Buffer, 1, Len(tblname)) = tblname Then
 
-                    FilePut(2, m)      ' 新しい文字列を書き込む
-                    z = z + 1
+                    FilePut(2, writebuffer)      ' 新しい文字列を書き込む
+                    matchcnt = matchcnt + 1
 
                     '---------------------------------------------------------------------------
                     '   文字列以外の場合ファイルへ文字列書き込み
@@ -331,19 +328,17 @@ Module filefcp
                 End If
             Loop
         Catch
-            errcd = 1
             TBLWT = False
             Exit Function
         End Try
         Try
             ' No matching line was found, so the entry is appended at the end.
-            If z = 0 Then
-                FilePut(2, m)                           ' テーブル追加の時使用
+            If matchcnt = 0 Then
+                FilePut(2, writebuffer)                           ' テーブル追加の時使用
             End If
             FileClose(1)
             FileClose(2)
         Catch
-            errcd = 2
             TBLWT = False
             Exit Function
         End Try
