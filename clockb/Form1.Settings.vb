@@ -1,7 +1,6 @@
 Imports Microsoft.VisualBasic
 Imports System
 Imports System.Threading
-Imports commdlg
 
 
 Partial Public Class Form1
@@ -342,7 +341,7 @@ Partial Public Class Form1
 
     Private Sub ComboBox17_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox17.SelectedIndexChanged
         ' Stored one higher than the index. Example: index 2 gives "3".
-        wavcnt = CStr(CDbl(CStr(ComboBox17.SelectedIndex)) + 1)
+        wavcnt = CStr(ComboBox17.SelectedIndex + 1)
     End Sub
 
     '
@@ -353,7 +352,6 @@ Partial Public Class Form1
         ' Becomes 1 when font size, wide, colour, background colour, toumei, taskbar or temae has
         ' changed. Only then is clocka restarted.
         Dim strfontflg As Integer
-        Dim datawk As String
 
         strfontflg = 0
 
@@ -372,20 +370,16 @@ Partial Public Class Form1
                     End
                 Else
                     strfontflg = 1
-                    datawk = texth
-                    If filefcp.TBLWT(pathname, "[texth]", datawk) = False Then
+                    If filefcp.TBLWT(pathname, "[texth]", texth) = False Then
                     End If
 
-                    datawk = textw
-                    If filefcp.TBLWT(pathname, "[textw]", datawk) = False Then
+                    If filefcp.TBLWT(pathname, "[textw]", textw) = False Then
                     End If
 
-                    datawk = formh
-                    If filefcp.TBLWT(pathname, "[formh]", datawk) = False Then
+                    If filefcp.TBLWT(pathname, "[formh]", formh) = False Then
                     End If
 
-                    datawk = formw
-                    If filefcp.TBLWT(pathname, "[formw]", datawk) = False Then
+                    If filefcp.TBLWT(pathname, "[formw]", formw) = False Then
                     End If
                 End If
             End If
@@ -656,7 +650,7 @@ Partial Public Class Form1
         Catch ex As Exception
             ' Any exception skips all remaining writes and the restart. Keys written before it
             ' stay written.
-            MsgBox("clockb [tblwt err]", +MsgBoxStyle.Critical)
+            MsgBox("clockb [tblwt err]", MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -870,7 +864,7 @@ Partial Public Class Form1
         Try
             Diagnostics.Process.Start(".\clockahelp.chm")
         Catch ex As Exception
-            MsgBox("clockb ファイルなし[clockahelp.chm]", +MsgBoxStyle.Information)
+            MsgBox("clockb ファイルなし[clockahelp.chm]", MsgBoxStyle.Information)
         End Try
 
     End Sub
@@ -1175,7 +1169,7 @@ Partial Public Class Form1
             savetimeadd = timeadd
 
         Catch ex As Exception
-            MsgBox("clockb [tblrd err]", +MsgBoxStyle.Critical)
+            MsgBox("clockb [tblrd err]", MsgBoxStyle.Critical)
         End Try
 
     End Sub

@@ -35,7 +35,7 @@ Partial Public Class Form1
             Dim wkwide As Integer
             wkwide = 0
             Select Case CInt(fontsize)
-                Case Is = 4
+                Case 4
 
                     ' Only the exact string "off" subtracts wkwide. Any other value keeps the full
                     ' width.
@@ -45,9 +45,7 @@ Partial Public Class Form1
 
                     formh = 8
                     formw = 27 - wkwide
-
-                    Exit Select
-                Case Is = 8
+                Case 8
 
                     If wide = "off" Then wkwide = 14
                     texth = 24
@@ -55,9 +53,7 @@ Partial Public Class Form1
 
                     formh = 14
                     formw = 44 - wkwide
-
-                    Exit Select
-                Case Is = 12
+                Case 12
 
                     ' Example: "off" gives textw 68 - 24 = 44 and formw 70 - 24 = 46.
                     If wide = "off" Then wkwide = 24
@@ -66,9 +62,7 @@ Partial Public Class Form1
 
                     formh = 19
                     formw = 70 - wkwide
-
-                    Exit Select
-                Case Is = 16
+                Case 16
 
                     If wide = "off" Then wkwide = 30
                     texth = 31
@@ -76,9 +70,7 @@ Partial Public Class Form1
 
                     formh = 25
                     formw = 92 - wkwide
-
-                    Exit Select
-                Case Is = 20
+                Case 20
 
                     If wide = "off" Then wkwide = 38
                     texth = 31
@@ -86,9 +78,7 @@ Partial Public Class Form1
 
                     formh = 31
                     formw = 116 - wkwide
-
-                    Exit Select
-                Case Is = 22
+                Case 22
 
                     If wide = "off" Then wkwide = 42
                     texth = 31
@@ -96,9 +86,7 @@ Partial Public Class Form1
 
                     formh = 34
                     formw = 120 - wkwide
-
-                    Exit Select
-                Case Is = 24
+                Case 24
 
                     If wide = "off" Then wkwide = 46
                     texth = 31
@@ -106,9 +94,7 @@ Partial Public Class Form1
 
                     formh = 37
                     formw = 130 - wkwide
-
-                    Exit Select
-                Case Is = 38
+                Case 38
 
                     If wide = "off" Then wkwide = 54
                     texth = 38
@@ -116,9 +102,6 @@ Partial Public Class Form1
 
                     formh = 60
                     formw = 204 - wkwide
-
-
-                    Exit Select
 
             End Select
         Catch
