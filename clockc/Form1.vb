@@ -86,7 +86,7 @@ Public Class Form1
         End
     End Sub
 
-    Private Sub NotifyIcon_sngleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIcon.Click
+    Private Sub NotifyIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIcon.Click
         Me.NotifyIcon.Visible = False ' アイコントレイから削除
         Application.Exit()
         End
